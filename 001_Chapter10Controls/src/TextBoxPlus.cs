@@ -1,0 +1,74 @@
+namespace Chapter_10_Controls
+{
+	using System;  
+	using System.Web.UI;
+	using System.Web;
+	using System.Web.UI.WebControls;
+	using System.ComponentModel;
+  
+	[DefaultProperty("LabelText"), 
+	ToolboxData("<{0}:TextBoxPlus runat=server></{0}:TextBoxPlus>")]  
+
+	public class TextBoxPlus : TextBox   
+	{    
+		//private member variables
+		private string _labelText;
+		private TextTypes _textType = TextTypes.PlainText;
+
+		//public member variables		
+		[Category("Appearance"),
+		Bindable(true), DefaultValue("")] 
+		public string LabelText
+		{
+			get
+			{
+				return _labelText;
+			}
+			set
+			{
+				_labelText = value;
+			}
+		}
+		[DefaultValue(TextTypes.PlainText),
+		Bindable(true),
+		Category("Appearance")]
+		public TextTypes TextType   
+		{    
+			get 
+			{    
+				return _textType;
+			}
+			set
+			{
+				_textType = value;
+			}
+		}
+
+		//methods
+		protected override void Render(HtmlTextWriter output)   
+		{
+			output.Write(LabelText);
+
+			if (this.Page.IsPostBack && _textType !=
+				TextTypes.PlainText)
+				FormatText();
+			base.Render(output);
+		} 
+
+		protected void FormatText()
+		{
+			switch(_textType)
+			{
+				case TextTypes.CurrencyText:
+					Text = double.Parse(
+						Text).ToString("C");
+					break;
+				case TextTypes.DecimalText:
+					Text = Convert.
+						ToDouble(Text).ToString("F");
+					break;
+			}
+		}
+
+	} //endclass 
+} //endnamespace

@@ -1,0 +1,4 @@
+namespace Chapter_10_Controls
+{
+	public enum TextTypes {CurrencyText, DecimalText, PlainText};
+}

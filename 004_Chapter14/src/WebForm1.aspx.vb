@@ -1,0 +1,31 @@
+''' <summary>
+''' Blank starter page; Label1 is declared in the designer partial file.
+''' </summary>
+Public Class WebForm1
+    Inherits System.Web.UI.Page
+
+#Region " Web Form Designer Generated Code "
+
+    'This call is required by the Web Form Designer.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+
+    End Sub
+
+    'NOTE: The following procedure is required by the Web Form Designer
+    'Do not modify it using the code editor.
+    Private Sub Page_Init(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Init
+        'CODEGEN: This method call is required by the Web Form Designer
+        'Do not modify it using the code editor.
+        InitializeComponent()
+    End Sub
+
+#End Region
+
+    ''' <summary>
+    ''' Runs on every request, postbacks included, after Page_Init has called InitializeComponent.
+    ''' </summary>
+    Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        'Put user code to initialize the page here
+    End Sub
+
+End Class
