@@ -1,0 +1,6 @@
+<%@ Page Language="C#" AutoEventWireup="false" Inherits="Chapter_04.TtestPage" %>
+<html>
+<body>
+	<asp:Label id="Message" runat="server" />
+</body>
+</html>

@@ -1,0 +1,5 @@
+<%@ Page Language="C#" AutoEventWireup="false" Inherits="Chapter_03.UseAnimals" %>
+<html>
+<body>
+</body>
+</html>
