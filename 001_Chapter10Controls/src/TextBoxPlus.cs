@@ -5,6 +5,7 @@ namespace Chapter_10_Controls
 	using System.Web;
 	using System.Web.UI.WebControls;
 	using System.ComponentModel;
+	using System.Globalization;
   
 	[DefaultProperty("LabelText"), 
 	ToolboxData("<{0}:TextBoxPlus runat=server></{0}:TextBoxPlus>")]  
@@ -61,7 +62,7 @@ namespace Chapter_10_Controls
 			{
 				case TextTypes.CurrencyText:
 					Text = double.Parse(
-						Text).ToString("C");
+						Text, NumberStyles.Currency).ToString("C");
 					break;
 				case TextTypes.DecimalText:
 					Text = Convert.

@@ -4,6 +4,7 @@ namespace Chapter_10_Controls
 	using System.Web.UI; 
 	using System.Web.UI.WebControls;
 	using System.ComponentModel; 
+	using System.Globalization;
 
 	[DefaultProperty("Text"),
 	ToolboxData("<{0}:TextBoxPlus_Comp runat=server></{0}:TextBoxPlus_Comp>")]   
@@ -86,7 +87,7 @@ namespace Chapter_10_Controls
 			{
 				case TextTypes.CurrencyText:
 					Text = double.Parse(
-						Text).ToString("C");
+						Text, NumberStyles.Currency).ToString("C");
 					break;
 				case TextTypes.DecimalText:
 					Text = Convert.ToDouble(
