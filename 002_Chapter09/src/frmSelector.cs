@@ -15,11 +15,13 @@ namespace Chapter_09
         private void cmdExercise_01_Click(object sender, EventArgs e)
         {
             frmTestFlight frmTestAircraft = new frmTestFlight();
+            frmTestAircraft.ShowDialog();
         }
 
         private void cmdExercise_02_Click(object sender, EventArgs e)
         {
             frmTestClassifiedAd frmTestClassifiedAd = new frmTestClassifiedAd();
+            frmTestClassifiedAd.ShowDialog();
         }
 
         private void cmdExercise_03_Click(object sender, EventArgs e)
@@ -63,6 +65,7 @@ namespace Chapter_09
         private void cmdExercise_04_Click(object sender, EventArgs e)
         {
             frmDemoSquares aDemoSq = new frmDemoSquares();
+            aDemoSq.ShowDialog();
         }
 
         private void cmdExercise_05_Click(object sender, EventArgs e)

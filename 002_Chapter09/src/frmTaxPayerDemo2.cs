@@ -1,0 +1,6 @@
+namespace Chapter_09
+{
+    public class frmTaxPayerDemo2 : frmTaxPayerDemo
+    {
+    }
+}
