@@ -14,6 +14,7 @@
 		<asp:Label id="Status" runat="server" />
 		<ch10:TextBoxPlus id="Price" runat="server" LabelText="Price: " TextType="CurrencyText" Text="0" />
 		<ch10:TextBoxPlus_Comp id="Amount" runat="server" LabelText="Amount: " TextType="DecimalText" Text="0" />
+		<ch10:TextBoxPlus_Comp id="Note" runat="server" LabelText="Note: " />
 		<asp:Button id="Submit" runat="server" Text="Submit" />
 	</form>
 </body>

@@ -70,7 +70,7 @@ namespace Chapter_10_Controls
 			output.WriteBeginTag("input");
 			output.WriteAttribute("name", this.UniqueID);
 			output.WriteAttribute("type", "text");
-			output.WriteAttribute("value", this._userName);
+			output.WriteAttribute("value", this._userName, true);
 			output.WriteLineNoTabs(" />");
 			output.WriteLine("\t\t\t</td>");
 			output.WriteLine("\t\t</tr>");
@@ -187,8 +187,7 @@ namespace Chapter_10_Controls
 		public bool LoadPostData(string postDataKey,
 			NameValueCollection postCollection)
 		{
-			string sTemp = postCollection[postDataKey];
-			string[] newValues = sTemp.Split(',');
+			string[] newValues = postCollection.GetValues(postDataKey);
 			bool valuesChanged = false;
 
 			// Code for Server-Side Data Validation section

@@ -58,15 +58,17 @@ namespace Chapter_10_Controls
 
 		protected void FormatText()
 		{
+			double value;
 			switch(_textType)
 			{
 				case TextTypes.CurrencyText:
-					Text = double.Parse(
-						Text, NumberStyles.Currency).ToString("C");
+					if (double.TryParse(Text, NumberStyles.Currency,
+						null, out value))
+						Text = value.ToString("C");
 					break;
 				case TextTypes.DecimalText:
-					Text = Convert.
-						ToDouble(Text).ToString("F");
+					if (double.TryParse(Text, out value))
+						Text = value.ToString("F");
 					break;
 			}
 		}

@@ -11,7 +11,7 @@ namespace Chapter_10_Controls
 
 	public class TextBoxPlus_Comp : WebControl     
 	{     
-		TextTypes textType;
+		TextTypes textType = TextTypes.PlainText;
 		Label label; 
 		TextBox textBox;
 
@@ -78,20 +78,23 @@ namespace Chapter_10_Controls
 			if (this.Page.IsPostBack
 				&& textType != TextTypes.PlainText)
 				FormatText();
+			base.OnPreRender(e);
 		}   
 
 		protected void FormatText()
 		{
 			EnsureChildControls();
+			double value;
 			switch(textType)
 			{
 				case TextTypes.CurrencyText:
-					Text = double.Parse(
-						Text, NumberStyles.Currency).ToString("C");
+					if (double.TryParse(Text, NumberStyles.Currency,
+						null, out value))
+						Text = value.ToString("C");
 					break;
 				case TextTypes.DecimalText:
-					Text = Convert.ToDouble(
-						Text).ToString("F");
+					if (double.TryParse(Text, out value))
+						Text = value.ToString("F");
 					break;
 			}
 		}

@@ -39,13 +39,18 @@ namespace Chapter_10_Controls.Tests
 
         public string Amount
         {
-            get { return Field(AmountName); }
+            get { return Field(CompName("Amount")); }
+        }
+
+        public string Note
+        {
+            get { return Field(CompName("Note")); }
         }
 
         // TextBoxPlus_Comp's text box has a generated name.
-        private string AmountName
+        private string CompName(string id)
         {
-            get { return Regex.Match(Html, "<span id=\"Amount\">.*?name=\"(\\w+)\"").Groups[1].Value; }
+            return Regex.Match(Html, "<span id=\"" + id + "\">.*?name=\"(\\w+)\"").Groups[1].Value;
         }
 
         // Presses one of RegLogin's buttons or links, with the values of its username and password fields.
@@ -55,9 +60,9 @@ namespace Chapter_10_Controls.Tests
                        .Concat(new[] { Pair("__EVENTTARGET", "RegLogin1"), Pair("__EVENTARGUMENT", argument) }));
         }
 
-        public void Submit(string price, string amount)
+        public void Submit(string price, string amount, string note)
         {
-            Post(new[] { Pair("Price", price), Pair(AmountName, amount), Pair("Submit", "Submit") });
+            Post(new[] { Pair("Price", price), Pair(CompName("Amount"), amount), Pair(CompName("Note"), note), Pair("Submit", "Submit") });
         }
 
         private string Field(string name)

@@ -43,9 +43,10 @@ namespace Chapter_10_Controls.Tests
         {
             var page = new ExamplePage();
 
-            page.RegLogin("Login", "nobody", "x");
+            page.RegLogin("Login", "Jo \"JJ\" Smith", "x");
 
             Assert.Equal("Username not found. Have you registered?", page.Status);
+            Assert.Contains("value=\"Jo &quot;JJ&quot; Smith\"", page.Html);
             Assert.Contains(RegisterLink, page.Html);
             Assert.Equal(Md5("password"), PasswordOf("TempUser"));
         }
@@ -65,6 +66,18 @@ namespace Chapter_10_Controls.Tests
             page.RegLogin("Login", "bob", "wrong");
             Assert.Equal("Invalid Password.", page.Status);
             Assert.DoesNotContain(RegisterLink, page.Html);
+        }
+
+        [Fact]
+        public void NamesAndPasswordsMayHoldCommas()
+        {
+            ExamplePage page = OpenRegisterForm();
+
+            page.RegLogin("Register", "Smith, Bob", "a,b", "a,b");
+
+            Assert.Equal(Md5("a,b"), PasswordOf("Smith, Bob"));
+            page.RegLogin("Login", "Smith, Bob", "a,b");
+            Assert.Equal("Credentials Validated.", page.Status);
         }
 
         [Theory]
@@ -87,13 +100,27 @@ namespace Chapter_10_Controls.Tests
         {
             var page = new ExamplePage();
 
-            page.Submit("1234.5", "7");
+            page.Submit("1234.5", "7", "7");
             Assert.Equal("$1,234.50", page.Price);
             Assert.Equal("7.00", page.Amount);
+            Assert.Equal("7", page.Note);
 
-            page.Submit(page.Price, page.Amount);
+            page.Submit(page.Price, page.Amount, page.Note);
             Assert.Equal("$1,234.50", page.Price);
             Assert.Equal("7.00", page.Amount);
+            Assert.Equal("7", page.Note);
+        }
+
+        [Fact]
+        public void TextBoxesKeepTextThatIsNoNumber()
+        {
+            var page = new ExamplePage();
+
+            page.Submit("abc", "", "abc");
+
+            Assert.Equal("abc", page.Price);
+            Assert.Equal("", page.Amount);
+            Assert.Equal("abc", page.Note);
         }
     }
 }

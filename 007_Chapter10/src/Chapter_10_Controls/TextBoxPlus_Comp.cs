@@ -2,6 +2,7 @@ using System;
 using System.Web.UI;
 using System.Web.UI.WebControls;
 using System.ComponentModel;
+using System.Globalization;
 using System.Drawing.Design;
 
 namespace Chapter_10_Controls {
@@ -73,20 +74,25 @@ namespace Chapter_10_Controls {
             // HTML keeps its text untouched.
             if ((Page.IsPostBack) && (textType != TextTypes.HTML))
                 FormatText();
+            base.OnPreRender(e);
         }
 
         protected void FormatText() {
             EnsureChildControls();
+            double currency;
+            int integer;
 
             switch (textType) {
                 case TextTypes.Currency:
-                    // Double.Parse throws on empty or non-numeric input; "C" uses the current
-                    // culture's currency symbol and decimals.
-                    Text = Double.Parse(Text).ToString("C");
+                    // Empty or non-numeric input is left as it is; "C" uses the current
+                    // culture's currency symbol and decimals, and is read back on the next postback.
+                    if (Double.TryParse(Text, NumberStyles.Currency, null, out currency))
+                        Text = currency.ToString("C");
                     break;
                 case TextTypes.Integer:
-                    // "F" gives two decimal places, so 42 becomes "42.00".
-                    Text = Convert.ToInt32(Text).ToString("F");
+                    // "F" gives two decimal places, so 42 becomes "42.00", which reads back as 42.
+                    if (Int32.TryParse(Text, NumberStyles.Number, null, out integer))
+                        Text = integer.ToString("F");
                     break;
             }
         }
