@@ -35,6 +35,7 @@ namespace Chapter_04{
 			Init += Page_Init;
 			Load += new System.EventHandler(Page_Load);
 		}
+
+		#endregion
 	}
 }
-#endregion
