@@ -369,20 +369,20 @@ namespace Chapter_10_Controls
 	{
 		StreamWriter myWriter = File.CreateText(
 			Page.Server.MapPath("Users.xml"));
-		myWriter.WriteLine(""+@"<users>");
-		myWriter.WriteLine(""+@"   <user>");
-		myWriter.WriteLine(""+@"      <registerDate>" +
+		myWriter.WriteLine(@"<users>");
+		myWriter.WriteLine(@"   <user>");
+		myWriter.WriteLine(@"      <registerDate>" +
 			DateTime.Today.ToShortDateString() +
 			"</registerDate>");
-		myWriter.WriteLine(""+@"      <username>" +
+		myWriter.WriteLine(@"      <username>" +
 			"TempUser" +
 			"</username>");
-		myWriter.WriteLine(""+@"      <password>" +
+		myWriter.WriteLine(@"      <password>" +
 			FormsAuthentication.HashPasswordForStoringInConfigFile(
 				"password", "MD5") +
 			"</password>");
-		myWriter.WriteLine(""+@"   </user>");
-		myWriter.WriteLine(""+@"</users>");
+		myWriter.WriteLine(@"   </user>");
+		myWriter.WriteLine(@"</users>");
 		myWriter.Close();
 	}
 	}
