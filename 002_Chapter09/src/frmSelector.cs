@@ -29,7 +29,7 @@ namespace Chapter_09
             frmSalesTransactionDemo frmDemo = new frmSalesTransactionDemo();
             SalesTransaction[] t = new SalesTransaction[3];
             string sp;
-            double sale, rate, com;
+            double sale, rate;
 
             for (int i = 0; i < t.Length; i++)
             {
@@ -39,7 +39,6 @@ namespace Chapter_09
                 sale = frmDemo.Sale;
                 rate = frmDemo.CommissionRate;
                 t[i] = new SalesTransaction(sp, sale, rate);
-                com = t[i].Commission;
 
                 MessageBox.Show("Salesperson's Name: " + t[i].SpName +
                                 "\nSale Total: " + t[i].Sale.ToString("c2") +
@@ -170,19 +169,17 @@ namespace Chapter_09
                 showLunch(lunches[k]);
         }
 
-        private void showLunch(params Lunch[] l)
+        private void showLunch(params Lunch[] lunches)
         {
-            Lunch[] lunches = new Lunch[l.Length];
             string s = "";
-            lunches = l;
 
             for (int i = 0; i < lunches.Length; i++)
             {
                 if (lunches[i].Drink != "")
                 {
-                    s += "Customer " + (i + 1) + ":\n    Entree: " + l[i].Entree +
-                        "  Side Dish: " + l[i].SideDish +
-                        "  Drink: " + l[i].Drink + "\n";
+                    s += "Customer " + (i + 1) + ":\n    Entree: " + lunches[i].Entree +
+                        "  Side Dish: " + lunches[i].SideDish +
+                        "  Drink: " + lunches[i].Drink + "\n";
                 }
             }
 
