@@ -138,7 +138,7 @@ namespace Chapter_09
             frmLunchDemo lDemo = new frmLunchDemo();
             Lunch[][] lunches = new Lunch[10][];
             Lunch[] lunch = new Lunch[25];
-            string e_, sd, d;
+            string entree, sd, d;
             int i = 0, j;
             bool flag;
 
@@ -147,8 +147,8 @@ namespace Chapter_09
                 j = 0;
                 do
                 {
-                    lDemo.ShowDialog(out e_, out sd, out d);
-                    lunch[j] = new Lunch(e_, sd, d);
+                    lDemo.ShowDialog(out entree, out sd, out d);
+                    lunch[j] = new Lunch(entree, sd, d);
                     ++j;
 
                     flag = MessageBox.Show("Add another lunch object to this order?",
